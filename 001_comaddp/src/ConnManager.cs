@@ -19,6 +19,14 @@ namespace comaddp
         }
         #endregion
 
+        #region ConnectionManager
+        [ComImport]
+        [Guid("BA126AD1-2166-11D1-B1D0-00805FC1270E")]
+        private class ConnectionManager
+        {
+        }
+        #endregion
+
         #region IEnumNetConnection
 
         [

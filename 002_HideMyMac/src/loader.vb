@@ -44,14 +44,14 @@ Public Class loader
                     appState = ApplicationState.MAIN_APP
                     ' Passing True makes the main form visible and restores it to normal size
                     ' after the swap.
-                    AppContext.SwitchTo(New frmMain, True)
+                    xcore.core.AppContext.SwitchTo(New frmMain, True)
                 Case AppAPI.AuthStatus.DEMO_EXPIRED, AppAPI.AuthStatus.FAILED_SERIAL
                     MsgBox("Unable to start trial period. Most likely this is because someone on this computer already obtained a trial key or has a register version of the software. If you believe this to be incorrect, please contact support.", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Error - " & Application.ProductName)
                 Case AppAPI.AuthStatus.FRAUD, AppAPI.AuthStatus.FAILED_HDD_KEY, AppAPI.AuthStatus.FAILED
             End Select
         Else
             appState = ApplicationState.MAIN_APP
-            AppContext.SwitchTo(New frmMain())
+            xcore.core.AppContext.SwitchTo(New frmMain())
         End If
 
     End Sub
