@@ -3,14 +3,15 @@
 
 ' Starts the program's parts as Sub Main joins them, behind the licence check, and drives its windows.
 Module Helpers
-    ' Runs Startup, sets appState as a test's own try, and shows the window that Sub Main would run.
-    Function StartAs(ByVal state As ApplicationState) As Form
+    ' Runs Startup, sets appState as a test's own try, and shows the window that Sub Main would run
+    ' (or the one that makeFirst makes) as the main form.
+    Function StartAs(ByVal state As ApplicationState, Optional ByVal makeFirst As Func(Of Form) = Nothing) As Form
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             f.Dispose()
         Next
         Startup()
         appState = state
-        Dim first As Form = FirstForm()
+        Dim first As Form = If(makeFirst, AddressOf FirstForm)()
         xcore.core.AppContext.MainForm = first
         first.Show()
         Application.DoEvents()
