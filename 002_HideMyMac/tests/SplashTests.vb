@@ -1,6 +1,23 @@
 
 Public Class SplashTests
     <Fact>
+    Sub StartupSetsTheStateFromTheStoredKey()
+        Dim settings As New AppSettings
+        Dim stored = settings.getValue("key")
+        Try
+            settings.setValue("key", "")
+            Startup()
+            Assert.Equal(ApplicationState.FIRST_RUN, appState)
+            settings.setValue("key", "ABCD-1234")
+            Startup()
+            Assert.Equal("ABCD-1234", myAPI.ProductKey)
+            Assert.Equal(ApplicationState.MUST_REG, appState)
+        Finally
+            settings.setValue("key", stored)
+        End Try
+    End Sub
+
+    <Fact>
     Sub FirstStartShowsTheShortenedTrialSplash()
         Dim splash As loader = StartAs(ApplicationState.FIRST_RUN)
         Assert.StartsWith("Welcome to Hide My MAC Address.", splash.lblIntro.Text)
