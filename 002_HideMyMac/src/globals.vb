@@ -25,12 +25,12 @@ Public Module globals
         myAPI = New AppAPI
         myAppSettings = New AppSettings
         myAdapters = New NetAddp.NetworkAdapters
-        Dim key As String = myAppSettings.getValue("key")
-        If key = "" Then
+        Dim storedKey As String = myAppSettings.getValue("key")
+        If storedKey = "" Then
             appState = ApplicationState.FIRST_RUN
             Return
         End If
-        myAPI.ProductKey = key
+        myAPI.ProductKey = storedKey
         Select Case myAPI.AuthorizeStauts()
             Case AppAPI.AuthStatus.AUTHORIZED
                 appState = If(myAPI.DemoMode, ApplicationState.SHOW_TIME, ApplicationState.MAIN_APP)
