@@ -274,7 +274,7 @@ namespace comaddp
 
 							// We need to free the PROPERTIES structure
 							IntPtr pConnProps = Marshal.AllocCoTaskMem(Marshal.SizeOf(connProps));
-							Marshal.StructureToPtr(connProps, pConnProps, true);
+							Marshal.StructureToPtr(connProps, pConnProps, false);
 							NcFreeNetconProperties(pConnProps);
 						}
 

@@ -49,10 +49,12 @@ Public Class frmAbout
             ' Positions are scaled to the display. Any failure is ignored so painting carries on.
             e.Graphics.DrawImage(globals.Resources.GetImage("icon"), New Point(CInt(3 * scaleX), CInt(7 * scaleY)))
 
-            e.Graphics.DrawLine(New Pen(Color.DarkGray, 1), CInt(122 * scaleX), CInt(75 * scaleY), CInt(361 * scaleX), CInt(75 * scaleY))
+            e.Graphics.DrawLine(Pens.DarkGray, CInt(122 * scaleX), CInt(75 * scaleY), CInt(361 * scaleX), CInt(75 * scaleY))
 
             ' A half-transparent line one pixel right and below the grey line.
-            e.Graphics.DrawLine(New Pen(Color.FromArgb(128, 0, 0, 0), 1), CInt(123 * scaleX), CInt(76 * scaleY), CInt(362 * scaleX), CInt(76 * scaleY))
+            Using shadow As New Pen(Color.FromArgb(128, 0, 0, 0), 1)
+                e.Graphics.DrawLine(shadow, CInt(123 * scaleX), CInt(76 * scaleY), CInt(362 * scaleX), CInt(76 * scaleY))
+            End Using
 
         Catch
         End Try

@@ -44,10 +44,12 @@ Public Class frmAbout
 
     Private Sub frmAbout_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
-            e.Graphics.DrawLine(New Pen(Color.DarkGray, 1), CInt(97 * scaleX), CInt(94 * scaleY), CInt(351 * scaleX), CInt(94 * scaleY))
+            e.Graphics.DrawLine(Pens.DarkGray, CInt(97 * scaleX), CInt(94 * scaleY), CInt(351 * scaleX), CInt(94 * scaleY))
             ' Drawn one pixel right and below in half-transparent black, as a shadow under the
             ' first line.
-            e.Graphics.DrawLine(New Pen(Color.FromArgb(128, 0, 0, 0), 1), CInt(98 * scaleX), CInt(95 * scaleY), CInt(352 * scaleX), CInt(95 * scaleY))
+            Using shadow As New Pen(Color.FromArgb(128, 0, 0, 0), 1)
+                e.Graphics.DrawLine(shadow, CInt(98 * scaleX), CInt(95 * scaleY), CInt(352 * scaleX), CInt(95 * scaleY))
+            End Using
         Catch
         End Try
     End Sub

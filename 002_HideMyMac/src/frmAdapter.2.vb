@@ -39,6 +39,10 @@ Public Class frmAdapter
 
     End Sub
 
+    Private Sub frmAdapter_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        RemoveHandler myAdapters.OnRefreshAdapters, AddressOf doRefresh
+    End Sub
+
     Private Sub buildList()
 
         Dim myNA As NetAddp.NetworkAdapter
@@ -64,9 +68,9 @@ Public Class frmAdapter
 
             lstAdapters.Items.Add(newConnection)
         Next myNA
-        ' Rows are added in Connections order, so SelectedIndex must be a valid row there or Item
-        ' throws.
-        lstAdapters.Items.Item(myAdapters.SelectedIndex).Selected = True
+        ' Rows are added in Connections order; no row is selected where SelectedIndex is no row there,
+        ' as in an empty adapter list.
+        If myAdapters.SelectedIndex < lstAdapters.Items.Count Then lstAdapters.Items.Item(myAdapters.SelectedIndex).Selected = True
 
     End Sub
 

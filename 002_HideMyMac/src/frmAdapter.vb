@@ -20,6 +20,10 @@ Public Class frmAdapter
 
     End Sub
 
+    Private Sub frmAdapter_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        RemoveHandler myAdapters.OnRefreshAdapters, AddressOf doRefresh
+    End Sub
+
     Private Sub buildList()
 
         Dim i As NetworkAdapter
@@ -50,8 +54,8 @@ Public Class frmAdapter
 
         Next
 
-        ' MyAdapters.SelectedIndex must be a valid row; an empty adapter list throws here.
-        lstAdapters.Items.Item(MyAdapters.SelectedIndex).Selected = True
+        ' No row is selected where MyAdapters.SelectedIndex is no row, as in an empty adapter list.
+        If MyAdapters.SelectedIndex < lstAdapters.Items.Count Then lstAdapters.Items.Item(MyAdapters.SelectedIndex).Selected = True
 
     End Sub
 
@@ -114,7 +118,9 @@ Public Class frmAdapter
     End Sub
     Private Sub frmAdapter_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
-            e.Graphics.DrawRectangle(New Pen(Color.Black, 2), 0, 1, Me.Width, Me.Height - 1)
+            Using border As New Pen(Color.Black, 2)
+                e.Graphics.DrawRectangle(border, 0, 1, Me.Width, Me.Height - 1)
+            End Using
             e.Graphics.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias
         Catch
         End Try

@@ -21,7 +21,9 @@ Public Class frmEnableError
 
     Private Sub frmEnableError_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         Try
-            e.Graphics.DrawRectangle(New Pen(Color.Black, 2), 0, 1, Me.Width, Me.Height - 1)
+            Using border As New Pen(Color.Black, 2)
+                e.Graphics.DrawRectangle(border, 0, 1, Me.Width, Me.Height - 1)
+            End Using
             e.Graphics.SmoothingMode = SmoothingMode.AntiAlias
         Catch
         End Try

@@ -65,9 +65,6 @@ Public Class loader
 
     Private Sub loader_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         adjustforDPI(Me, 0, 0)
-        ' The background is built after the DPI adjustment so it matches the scaled size that
-        ' Paint draws.
-        b = frmBackground(Width, Height)
         ' The close picture is parented to the caption so its transparent background shows the
         ' caption image.
         picClose.Parent = lblCap
@@ -114,6 +111,9 @@ Public Class loader
             Case ApplicationState.FIRST_RUN
                 cmdTrial.Text = "&Start Trial"
         End Select
+        ' The background is built after the DPI adjustment and the shortening above, so it matches
+        ' the size that Paint draws.
+        b = frmBackground(Width, Height)
 
     End Sub
 

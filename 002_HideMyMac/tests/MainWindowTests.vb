@@ -56,6 +56,17 @@ Public Class MainWindowTests
                      picker.lstAdapters.Columns.Cast(Of ColumnHeader).Select(Function(c) c.Text))
         Assert.Equal(myAdapters.Connections.Select(AddressOf Shown), picker.lstAdapters.Items.Cast(Of ListViewItem).Select(AddressOf Row))
         Assert.Equal(myAdapters.SelectedIndex, picker.lstAdapters.SelectedIndices(0))
+
+        picker.Close()
+        Dim thrown As Exception = Nothing
+        Dim record As Threading.ThreadExceptionEventHandler = Sub(s, ev) thrown = ev.Exception
+        AddHandler Application.ThreadException, record
+        myAdapters.SelectAdapter(myAdapters.Connections.Count)
+        picker = New frmAdapter
+        picker.Show()
+        RemoveHandler Application.ThreadException, record
+        Assert.Null(thrown)
+        Assert.Empty(picker.lstAdapters.SelectedIndices)
     End Sub
 
     <Fact>
