@@ -14,7 +14,7 @@ Public Class loader
 
     End Sub
 
-    Dim b As Bitmap
+    Dim background As Bitmap
     Private Sub cmdBuy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdBuy.Click
         ' This lets the browser open above this window.
         TopMost = False
@@ -57,10 +57,10 @@ Public Class loader
     End Sub
 
     Private Sub cmdReg_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdReg.Click
-        Dim r = New key
+        Dim keyWindow = New key
         ' The form is hidden, not closed, while the key window is shown.
         Hide()
-        r.Show()
+        keyWindow.Show()
     End Sub
 
     Private Sub loader_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
@@ -113,7 +113,7 @@ Public Class loader
         End Select
         ' The background is built after the DPI adjustment and the shortening above, so it matches
         ' the size that Paint draws.
-        b = frmBackground(Width, Height)
+        background = frmBackground(Width, Height)
 
     End Sub
 
@@ -153,7 +153,7 @@ Public Class loader
     End Sub
 
     Private Sub loader_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
-        e.Graphics.DrawImage(b, 0, 0)
+        e.Graphics.DrawImage(background, 0, 0)
         e.Graphics.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias
         e.Graphics.InterpolationMode = Drawing2D.InterpolationMode.Bicubic
         e.Graphics.DrawImage(Resources.GetImage("icon"), New Point(12 * scaleX, 22 * scaleY))
