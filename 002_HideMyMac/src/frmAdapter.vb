@@ -26,25 +26,25 @@ Public Class frmAdapter
 
     Private Sub buildList()
 
-        Dim i As NetworkAdapter
+        Dim adapter As NetworkAdapter
 
-        Dim w As Integer
+        Dim columnWidth As Integer
 
         ' For example, 613 / 4 = 153.25 rounds to 153, giving columns of 193, 173, 123 and 108, or
         ' 597 pixels in all.
-        w = lstAdapters.Width / 4
+        columnWidth = lstAdapters.Width / 4
 
-        lstAdapters.Columns.Add("Network Adapter", w + 40, HorizontalAlignment.Left)
-        lstAdapters.Columns.Add("Connection Name", w + 20, HorizontalAlignment.Left)
-        lstAdapters.Columns.Add("IP Address", w - 30, HorizontalAlignment.Left)
-        lstAdapters.Columns.Add("Current MAC", w - 45, HorizontalAlignment.Left)
+        lstAdapters.Columns.Add("Network Adapter", columnWidth + 40, HorizontalAlignment.Left)
+        lstAdapters.Columns.Add("Connection Name", columnWidth + 20, HorizontalAlignment.Left)
+        lstAdapters.Columns.Add("IP Address", columnWidth - 30, HorizontalAlignment.Left)
+        lstAdapters.Columns.Add("Current MAC", columnWidth - 45, HorizontalAlignment.Left)
 
-        For Each i In MyAdapters.Connections
+        For Each adapter In myAdapters.Connections
 
-            Dim item As New ListViewItem(i.ShortName)
-            Dim subConnName As New ListViewItem.ListViewSubItem(item, i.ConnectionName)
-            Dim subIP As New ListViewItem.ListViewSubItem(item, i.IP)
-            Dim submacaddr As New ListViewItem.ListViewSubItem(item, i.CurrentMAC)
+            Dim item As New ListViewItem(adapter.ShortName)
+            Dim subConnName As New ListViewItem.ListViewSubItem(item, adapter.ConnectionName)
+            Dim subIP As New ListViewItem.ListViewSubItem(item, adapter.IP)
+            Dim submacaddr As New ListViewItem.ListViewSubItem(item, adapter.CurrentMAC)
 
             item.SubItems.Add(subConnName)
             item.SubItems.Add(subIP)
@@ -54,8 +54,8 @@ Public Class frmAdapter
 
         Next
 
-        ' No row is selected where MyAdapters.SelectedIndex is no row, as in an empty adapter list.
-        If MyAdapters.SelectedIndex < lstAdapters.Items.Count Then lstAdapters.Items.Item(MyAdapters.SelectedIndex).Selected = True
+        ' No row is selected where myAdapters.SelectedIndex is no row, as in an empty adapter list.
+        If myAdapters.SelectedIndex < lstAdapters.Items.Count Then lstAdapters.Items.Item(myAdapters.SelectedIndex).Selected = True
 
     End Sub
 
@@ -75,7 +75,7 @@ Public Class frmAdapter
 
     Private Sub cmdRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRefresh.Click
 
-        MyAdapters.ReloadAdapters(True)
+        myAdapters.ReloadAdapters(True)
 
     End Sub
 
@@ -92,13 +92,13 @@ Public Class frmAdapter
     Private Sub cmdSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSelect.Click
 
         Dim pos As Integer
-        Dim i As ListViewItem
+        Dim item As ListViewItem
 
-        For Each i In lstAdapters.Items
+        For Each item In lstAdapters.Items
 
-            If i.Selected Then
+            If item.Selected Then
 
-                pos = i.Index
+                pos = item.Index
 
                 Exit For
 
@@ -107,7 +107,7 @@ Public Class frmAdapter
         Next
 
         ' If no row is selected, pos stays 0, so the first adapter is chosen.
-        MyAdapters.SelectAdapter(pos)
+        myAdapters.SelectAdapter(pos)
 
     End Sub
 
