@@ -22,8 +22,7 @@ Public Class frmAbout
     Private Sub frmAbout_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         'setup the correct form size for the user's display resolution
-        Dim frmAbout As Form = Me
-        adjustforDPI(frmAbout, 0, 0)
+        adjustforDPI(Me, 0, 0)
 
         ' Setting TopMost and then clearing it brings the window to the front without keeping it
         ' always on top.
