@@ -278,13 +278,7 @@ namespace comaddp
 							NcFreeNetconProperties(pConnProps);
 						}
 
-						try
-						{
-							conn = null;
-						}
-						catch
-						{
-						}
+						conn = null;
 					}
 					con = null;
 				}
